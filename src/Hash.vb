@@ -1,0 +1,73 @@
+Imports System.Runtime.InteropServices
+Public Module Hash
+
+    Public VELOCITY_MULTIPLIER As Single = 50.0F
+
+    Function GetHash(ByVal str As String) As UInt32
+
+        Dim last_hash_value As UInt32 = 0
+
+        Dim strc As String = ""
+        Dim i As Integer = 0
+        Dim IsNullReached As Boolean = False
+
+        ' The first character is read without a guard, so str must not be empty. A leading null
+        ' char ends the loop before anything is hashed.
+        If str(i) = vbNullChar Then
+            IsNullReached = True
+            i += 1
+        End If
+
+
+        str = str.ToLower()
+        While i < str.Length
+            Dim ch As String = str(i)
+            ' Hashing stops at the first null char, and anything after it is ignored.
+            If IsNullReached Or vbNullChar = ch Then
+                Exit While
+            End If
+            If ch = "\\" Then
+                ch = "/"
+            End If
+            strc = ch & CStr(last_hash_value)
+            Dim POW As Integer = Int32.Parse("&H" + strc)
+            last_hash_value = POW << 10
+
+            POW += last_hash_value
+
+            last_hash_value = POW >> 6
+
+            last_hash_value = last_hash_value ^ POW
+            i = i + 1
+        End While
+        strc = last_hash_value << 3
+
+        strc = last_hash_value & strc
+
+        Dim POW2 As Integer = CLng(strc) >> 11
+
+        strc = (POW2 ^ strc)
+
+        POW2 = CLng(strc) << 15
+        last_hash_value = POW2 + strc
+        ' Turns 0 into 2 and 1 into 3, so the result is never below 2.
+        If last_hash_value < 2 Then
+            last_hash_value = last_hash_value + 2
+        End If
+
+        Return last_hash_value
+    End Function
+    ''' <summary>
+    ''' Both fields overlay the same four bytes, so writing Int32 = -1 reads back as UInt32 =
+    ''' 4294967295.
+    ''' </summary>
+    <StructLayout(LayoutKind.Explicit)> _
+    Public Structure HashContainer
+        <FieldOffset(0)> _
+        Public Int32 As Integer
+
+        <FieldOffset(0)> _
+        Public UInt32 As UInteger
+
+    End Structure
+End Module

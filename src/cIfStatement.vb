@@ -1,0 +1,86 @@
+Imports System.Collections.ObjectModel
+
+Public Class cIfStatement
+    Public id = 0
+    Public ifVars As New Collection(Of CodeLine)
+    Public ifVarVals As New Collection(Of CodeLine)
+    Public ifFunction As New Collection(Of CodeLine)
+    Public operators As New Collection(Of String)
+    Public operatorsTypes As New Collection(Of String)
+    Public operations As New Collection(Of String)
+
+    Public Function getIfStatement()
+        Dim k As Integer, ifS As String = "", x As Integer = 0, op As String = ""
+        For k = 0 To operators.Count - 1 Step 2
+            ' For operators {a, 1, b, 2} and operations {=, >} this gives "a = 1 AND b > 2".
+            op = op + operators.Item(k) + " " + operations.Item(x) + " " + operators.Item(k + 1)
+            If k + 2 < operators.Count Then
+                op += " AND "
+            End If
+            x += 1
+        Next
+        Return op
+    End Function
+    Public Sub findTypes()
+        Dim indexer As Single = 0
+        Dim t As New Collection(Of String)
+        For Each oper As String In operators
+            oper = Trim(oper)
+            ' Numbers are checked before quotes: 1.5 gives Single, 15 gives Int32.
+            If IsNumeric(oper) Then ' it's an integer or single
+                If oper.Contains(".") Then
+                    t.Add("Single")
+                Else
+                    t.Add("Int32")
+                End If
+            ElseIf oper.Contains("""") Then
+                t.Add("String")
+            Else
+                Dim bool As Boolean = False
+                If Boolean.TryParse(oper, bool) Then
+                    t.Add("Boolean")
+                Else
+                    t.Add("Object")
+                End If
+            End If
+        Next
+        operatorsTypes = t
+    End Sub
+    Public Function evaluate(func As CodeFunction) As Boolean
+        Dim eval As Boolean = False
+        Dim ind As Integer = 0
+        Dim i As Integer = 0
+        findTypes()
+
+
+        If operators.Count >= 2 Then
+            ' Operands come in pairs, so operators needs an even count; operations holds one
+            ' comparison per pair, indexed by i.
+            While ind < operators.Count
+                'need to evaluate operators
+                'check the vars 
+                Dim var1 As CodeLine = getVar(operators.Item(ind), func)
+                Dim var2 As CodeLine = getVar(operators.Item(ind + 1), func)
+                If CompareTo(var1, var2, operations.Item(i)) = True Then
+                    Console.WriteLine("EXECUTING")
+                    For Each statement In Me.ifFunction
+                        findFunction(statement)
+                    Next
+                    For Each var In Me.ifVarVals
+                        ' Only each assignment's first value is passed.
+                        EXECUTECODE("setVar", New String() {var.Name, var.Values.Item(0)})
+                    Next
+                    ' Every pair is tested, and each pair that holds reruns the statements and
+                    ' assignments, so true means at least one pair held.
+                    eval = True
+
+                End If
+
+                ind += 2
+                i += 1
+            End While
+        End If
+
+        Return eval
+    End Function
+End Class

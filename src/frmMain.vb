@@ -1,0 +1,30 @@
+Public Class frmMain
+    ''' <summary>
+    ''' Compiles the interpreter text as Visual Basic into an in-memory library.
+    ''' ScripthookDotNet.dll must be resolvable when this runs.
+    ''' </summary>
+    Public Shared Sub Compile()
+        Dim Code As String = My.Forms.IWEInterpretor.Code.Text
+        Dim csc As New Microsoft.VisualBasic.VBCodeProvider()
+        Dim parameters As New System.CodeDom.Compiler.CompilerParameters
+        parameters.ReferencedAssemblies.Add("mscorlib.dll")
+        parameters.ReferencedAssemblies.Add("System.dll")
+        parameters.ReferencedAssemblies.Add("System.Windows.Forms.dll")
+        parameters.ReferencedAssemblies.Add("ScripthookDotNet.dll")
+        parameters.GenerateExecutable = False
+        parameters.GenerateInMemory = True
+        Dim results As System.CodeDom.Compiler.CompilerResults = csc.CompileAssemblyFromSource(parameters, Code)
+        If results.Errors.Count > 0 Then
+            ' Every compile error gets its own message box.
+            For Each [error] In results.Errors
+                MessageBox.Show([error].ToString())
+            Next
+        Else
+            ' The type must be named exactly TempClass with no namespace. If it is not found,
+            ' Nothing is returned. Creating it runs its constructor.
+            Dim TempClassInstance As Object = results.CompiledAssembly.CreateInstance("TempClass")
+            Dim args As Object() = New Object(-1) {}
+        End If
+    End Sub
+
+End Class
