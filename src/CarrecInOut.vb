@@ -176,7 +176,7 @@ Public Class CarrecInOut
         Dim i = 0
         ' With no samples, nothing is written and the file is left as it is.
         If record.Count = 0 Then Exit Sub
-        Dim data(32 * record.Count) As Byte
+        Dim data(32 * record.Count - 1) As Byte
         While i < record.Count
             Dim rec = record(i)
             ' The offsets here mirror the ones used in loadRRR: 0 time, 4/6/8 velocity, 10-15
