@@ -176,6 +176,7 @@ Module IWE_Functions
                 val = val.Substring(0, val.IndexOf(" "))
             End If
             Dim numa As Decimal = CDec(parseEquation(val, func, "-").Value)
+            total += numa
             str = str.Replace(val, "")
             line.Values.Add(CStr(numa))
             line.Name = "EQ"
