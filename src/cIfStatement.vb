@@ -61,7 +61,8 @@ Public Class cIfStatement
                 'check the vars 
                 Dim var1 As CodeLine = getVar(operators.Item(ind), func)
                 Dim var2 As CodeLine = getVar(operators.Item(ind + 1), func)
-                If CompareTo(var1, var2, operations.Item(i)) = True Then
+                ' An ELSE (id 2) has no condition: once evalCode reaches it, its body runs.
+                If CompareTo(var1, var2, operations.Item(i)) = True Or id = 2 Then
                     Console.WriteLine("EXECUTING")
                     For Each statement In Me.ifFunction
                         findFunction(statement)
