@@ -23,8 +23,9 @@ Public Class IWEInterpretor
             functions.Nodes.Add(func.Name)
         Next
         For Each var As CodeLine In IWE_Functions.VARS
-            globals.Nodes.Add(var.Name & " = " & var.getValues())
+            globals.Nodes.Add("")
         Next
+        ShowGlobals()
         TreeView1.ExpandAll()
     End Sub
 
