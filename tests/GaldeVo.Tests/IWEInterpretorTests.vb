@@ -38,7 +38,7 @@ Public Class IWEInterpretorTests
         Assert.Equal(1, window.TreeView1.Nodes.Count)
         Dim root As TreeNode = window.TreeView1.Nodes(0)
         Assert.Equal(3, root.Nodes.Count)
-        Assert.Equal({"X = X+1", "Z = 7"}, Texts(root.Nodes(0)))
+        Assert.Equal({"X = X+1"}, Texts(root.Nodes(0)))
         Assert.Equal({"MAIN", "HELPER"}, Texts(root.Nodes(1)))
         Assert.Equal({"VAR X = 5", "VAR Y = 0", "VAR Z = 0", "VAR LIMIT = 5"}, Texts(root.Nodes(2)))
     End Sub
@@ -55,6 +55,9 @@ Public Class IWEInterpretorTests
         Assert.Equal(Color.DarkGreen, root.Nodes(1).Nodes(1).ForeColor)
         DoubleClickFunction(window, 0)
         Assert.Equal("X = 7", root.Nodes(2).Nodes(0).Text)
+        DoubleClickFunction(window, 1)
+        Assert.Equal({"Z = 7"}, Texts(root.Nodes(0)))
+        Assert.Equal(Color.Red, root.Nodes(0).Nodes(0).ForeColor)
     End Sub
 
     <Fact>
