@@ -26,30 +26,31 @@ Public Module Hash
             If IsNullReached Or vbNullChar = ch Then
                 Exit While
             End If
-            If ch = "\\" Then
+            If ch = "\" Then
                 ch = "/"
             End If
-            strc = ch & CStr(last_hash_value)
-            Dim POW As Integer = Int32.Parse("&H" + strc)
-            last_hash_value = POW << 10
+            ' The sums and shifts are kept to 32 bits, as the UInt32 hash wraps.
+            strc = CStr((last_hash_value + AscW(ch)) And UInt32.MaxValue)
+            Dim POW As Long = CLng(strc)
+            last_hash_value = (POW << 10) And UInt32.MaxValue
 
-            POW += last_hash_value
+            POW = (POW + last_hash_value) And UInt32.MaxValue
 
             last_hash_value = POW >> 6
 
-            last_hash_value = last_hash_value ^ POW
+            last_hash_value = last_hash_value Xor POW
             i = i + 1
         End While
         strc = last_hash_value << 3
 
-        strc = last_hash_value & strc
+        strc = (last_hash_value + CLng(strc)) And UInt32.MaxValue
 
-        Dim POW2 As Integer = CLng(strc) >> 11
+        Dim POW2 As Long = CLng(strc) >> 11
 
-        strc = (POW2 ^ strc)
+        strc = (POW2 Xor CLng(strc))
 
-        POW2 = CLng(strc) << 15
-        last_hash_value = POW2 + strc
+        POW2 = (CLng(strc) << 15) And UInt32.MaxValue
+        last_hash_value = (POW2 + CLng(strc)) And UInt32.MaxValue
         ' Turns 0 into 2 and 1 into 3, so the result is never below 2.
         If last_hash_value < 2 Then
             last_hash_value = last_hash_value + 2
