@@ -818,8 +818,9 @@ Module IWE_Functions
                 value = calculateEquation(cindex.Values(0).Trim, iw).Values(0)
             End If
             EXECUTECODE("setVar", New String() {cindex.Name.Trim, value})
-            ' i must match the order of VarValues under the root's first child.
-            If My.Forms.IWEInterpretor.TreeView1.Nodes(0).Nodes.Count > 1 Then
+            ' i must match the order of VarValues under the root's first child. A called function
+            ' may have more assignments than that list shows.
+            If My.Forms.IWEInterpretor.TreeView1.Nodes(0).Nodes.Count > 1 AndAlso My.Forms.IWEInterpretor.TreeView1.Nodes(0).Nodes(0).Nodes.Count > i Then
                 My.Forms.IWEInterpretor.TreeView1.Nodes(0).Nodes(0).Nodes(i).ForeColor = Color.Red
             End If
             i += 1

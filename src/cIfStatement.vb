@@ -61,8 +61,11 @@ Public Class cIfStatement
                 'check the vars 
                 Dim var1 As CodeLine = getVar(operators.Item(ind), func)
                 Dim var2 As CodeLine = getVar(operators.Item(ind + 1), func)
-                ' An ELSE (id 2) has no condition: once evalCode reaches it, its body runs.
-                If CompareTo(var1, var2, operations.Item(i)) = True Or id = 2 Then
+                ' An ELSE (id 2) has no condition: once evalCode reaches it, its body runs. The pairs
+                ' are joined by AND, so a pair that fails ends the test, and the body runs once, after
+                ' the last pair held.
+                If CompareTo(var1, var2, operations.Item(i)) = False And id <> 2 Then Exit While
+                If ind + 2 >= operators.Count Then
                     Console.WriteLine("EXECUTING")
                     For Each statement In Me.ifFunction
                         findFunction(statement)
@@ -71,8 +74,7 @@ Public Class cIfStatement
                         ' Only each assignment's first value is passed.
                         EXECUTECODE("setVar", New String() {var.Name, var.Values.Item(0)})
                     Next
-                    ' Every pair is tested, and each pair that holds reruns the statements and
-                    ' assignments, so true means at least one pair held.
+                    ' True means every pair held and the body ran.
                     eval = True
 
                 End If

@@ -115,23 +115,31 @@ Public Class InterpreterTests
     End Sub
 
     <Fact>
-    Public Sub EvaluateRunsTheBodyWhenAnyPairHolds()
+    Public Sub EvaluateRunsTheBodyOnceWhenEveryPairHolds()
         IWE_Functions.parser({"VAR A = 1", "VAR B = 2", "VAR C = 0"})
         Dim func As New CodeFunction
-        Dim condition As cIfStatement = IWE_Functions.parseIfOperations("A > B AND A == A", 0)
-        condition.ifVarVals.Add(Line("C", "5"))
-        Assert.True(condition.evaluate(func))
-        Assert.Equal("5", IWE_Functions.VARS(2).Values(0))
-
-        Dim failing As cIfStatement = IWE_Functions.parseIfOperations("A > B", 0)
-        failing.ifVarVals.Add(Line("C", "6"))
+        Dim failing As cIfStatement = IWE_Functions.parseIfOperations("A > B AND A == A", 0)
+        failing.ifVarVals.Add(Line("C", "5"))
         Assert.False(failing.evaluate(func))
-        Assert.Equal("5", IWE_Functions.VARS(2).Values(0))
+        Assert.Equal("0", IWE_Functions.VARS(2).Values(0))
 
         Dim otherwise As cIfStatement = IWE_Functions.parseIfOperations("", 2)
         otherwise.ifVarVals.Add(Line("C", "7"))
         Assert.True(otherwise.evaluate(func))
         Assert.Equal("7", IWE_Functions.VARS(2).Values(0))
+
+        ' ADD has more assignments than MAIN, whose list the tree shows while ADD runs.
+        Dim window As IWEInterpretor = IWEInterpretorTests.OpenWindow({
+            "VAR N = 0", "VAR M = 0", "VAR ONE = 1", "VAR TWO = 2",
+            "MAIN()", "{", "N=N+1",
+            "IF ONE > TWO AND ONE == ONE", "{", "ADD()", "}",
+            "IF ONE < TWO AND ONE == ONE", "{", "ADD()", "}",
+            "}",
+            "ADD()", "{", "N=N+10", "M=M+1", "}"})
+        window.ParseButton.PerformClick()
+        IWEInterpretorTests.DoubleClickFunction(window, 0)
+        Assert.Equal("11", IWE_Functions.VARS(0).Values(0))
+        Assert.Equal("1", IWE_Functions.VARS(1).Values(0))
     End Sub
 
     <Fact>
