@@ -70,9 +70,12 @@ Module IWE_Functions
     ''' </summary>
     Function calcTwo(a As String, b As String, func As CodeFunction, operation As String) As Integer
 
+        ' An empty left operand, as in "-5" or in the "+1" that is left of "2*3+1", counts as 0.
+        If a = "" Then a = "0"
         ' Moves a variable name into a, so that a lone literal ends up in b for the lookup branch
-        ' below.
-        If IsNumeric(a) And Not IsNumeric(b) Then
+        ' below; swapped keeps the literal on the left of the operation.
+        Dim swapped As Boolean = IsNumeric(a) And Not IsNumeric(b)
+        If swapped Then
             Dim tmp As String = a
             a = b
             b = tmp
@@ -91,9 +94,12 @@ Module IWE_Functions
             ' getVar returns a new CodeLine when nothing matches, and only a line with at least
             ' one value is used.
             If var.Values.Count > 0 Then
-                If var.ValueTypes(0) = "Int32" Then
+                ' As with two numbers, a "." in the literal switches to Single.
+                If var.ValueTypes(0) = "Int32" And Not b.Contains(".") Then
+                    If swapped Then Return doOperation(Integer.Parse(b), Integer.Parse(var.Values(0)), operation)
                     Return doOperation(Integer.Parse(var.Values(0)), Integer.Parse(b), operation)
-                ElseIf var.ValueTypes(0) = "Single" Then
+                ElseIf var.ValueTypes(0) = "Single" Or var.ValueTypes(0) = "Int32" Then
+                    If swapped Then Return doOperation(Single.Parse(b), Single.Parse(var.Values(0)), operation)
                     Return doOperation(Single.Parse(var.Values(0)), Single.Parse(b), operation)
                 End If
             End If

@@ -41,8 +41,8 @@ Public Class InterpreterTests
         Dim func As New CodeFunction
         Assert.Equal(6, IWE_Functions.calcTwo("2", "3", func, "*"))
         Assert.Equal(2, IWE_Functions.calcTwo("1.5", "1", func, "+"))
-        ' A literal before a name is swapped behind it: "10" - X is worked out as X - 10.
-        Assert.Equal(-6, IWE_Functions.calcTwo("10", "X", func, "-"))
+        Assert.Equal(6, IWE_Functions.calcTwo("10", "X", func, "-"))
+        Assert.Equal(6, IWE_Functions.calcTwo("X", "1.5", func, "+"))
         Assert.Equal(4, IWE_Functions.calcTwo("H", "2.5", func, "+"))
         Assert.Equal(0, IWE_Functions.calcTwo("X", "H", func, "+"))
 
@@ -54,8 +54,8 @@ Public Class InterpreterTests
         Assert.Equal("7", IWE_Functions.calculateEquation("10-3", func).Values(0))
         Assert.Equal("3", IWE_Functions.calculateEquation("X-1", func).Values(0))
         Assert.Equal("4", IWE_Functions.calculateEquation("8/2", func).Values(0))
-        ' Only the leading run of each operator counts, so the "+1" after "2*3" is lost.
-        Assert.Equal("6", IWE_Functions.calculateEquation("2*3+1", func).Values(0))
+        Assert.Equal("7", IWE_Functions.calculateEquation("2*3+1", func).Values(0))
+        Assert.Equal("-5", IWE_Functions.calculateEquation("-5", func).Values(0))
     End Sub
 
     <Fact>
