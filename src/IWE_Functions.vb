@@ -228,7 +228,7 @@ Module IWE_Functions
             ElseIf IsNumeric(name) Then
                 ' For a numeric name, every function var visited here must have a numeric first
                 ' value, or CDbl throws.
-                If CDbl(item.Values(0)) = Integer.Parse(name) Then
+                If CDbl(item.Values(0)) = CDbl(name) Then
                     line = item
                 End If
                 If CDbl(item.Values(0)) = Single.Parse(name) Then
@@ -245,7 +245,7 @@ Module IWE_Functions
                 Exit For
             ElseIf IsNumeric(name) And IsNumeric(item.Values(0)) Then
                 If Not item.Values(0).Contains(".") Then
-                    If Integer.Parse(item.Values(0)) = Integer.Parse(name) Then
+                    If Integer.Parse(item.Values(0)) = CDbl(name) Then
                         line = item
                     End If
                 Else

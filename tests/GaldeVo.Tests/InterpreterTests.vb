@@ -98,8 +98,8 @@ Public Class InterpreterTests
         Assert.Same(IWE_Functions.VARS(0), IWE_Functions.getVar("9", func))
         Assert.Same(func.Vars(1), IWE_Functions.getVar("4", func))
         Assert.Empty(IWE_Functions.getVar("NONE", func).Values)
-        IWE_Functions.parser({"VAR S = 2.5"})
-        Assert.Same(IWE_Functions.VARS(0), IWE_Functions.getVar("2.5", New CodeFunction))
+        IWE_Functions.parser({"VAR I = 1", "VAR S = 2.5"})
+        Assert.Same(IWE_Functions.VARS(1), IWE_Functions.getVar("2.5", func))
     End Sub
 
     <Fact>
