@@ -25,7 +25,7 @@ Public Class CodeExecution
                 For Each j As String In CharArray
                     If IWE_Functions.VARS(i).Values.Count > x Then
                         IWE_Functions.VARS(i).Values(x) = CharArray(x)
-                        IWE_Functions.VARS(i).getValueType()
+                        IWE_Functions.VARS(i).findTypes()
                         Console.WriteLine("setting var: " & name & "= " & IWE_Functions.VARS(i).Values(0))
                     End If
                     x += 1

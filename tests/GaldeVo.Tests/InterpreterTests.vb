@@ -110,6 +110,8 @@ Public Class InterpreterTests
         Assert.Equal("A", IWE_Functions.VARS(0).Name)
         IWE_Functions.EXECUTECODE("setVar", {"B", "3,4,5"})
         Assert.Equal("3, 4", IWE_Functions.VARS(1).getValues())
+        IWE_Functions.EXECUTECODE("setVar", {"A", """S"""})
+        Assert.Equal("String", IWE_Functions.VARS(0).getTypes())
         Assert.False(New CodeExecution().setVar("NONE", "1"))
         Assert.Throws(Of MissingMemberException)(Sub() IWE_Functions.EXECUTECODE("noSuchMethod", {"A"}))
     End Sub
