@@ -295,7 +295,7 @@ Module IWE_Functions
         For Each function_content As String In inputText
             'totally cut the +(addition algo) from this 
             function_content = function_content.Trim.ToUpper
-            function_content.Replace(ChrW(9), "")
+            function_content = function_content.Replace(ChrW(9), "")
             If function_content = "" Then
                 Continue For
             End If
