@@ -511,7 +511,7 @@ Module IWE_Functions
                                 MsgBox("func")
                                 Dim dddd As New CodeLine()
                                 Console.WriteLine("notFunction and contains comma")
-                                Dim ff As String() = Split(port, ",")
+                                Dim ff As String() = Split(port.Replace("(", ",").Replace(")", ""), ",")
                                 If ff.Length > 0 Then
                                     Dim cnt As Integer = 0
                                     For Each item As String In ff
