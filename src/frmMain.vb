@@ -14,10 +14,10 @@ Public Class frmMain
         parameters.GenerateExecutable = False
         parameters.GenerateInMemory = True
         Dim results As System.CodeDom.Compiler.CompilerResults = csc.CompileAssemblyFromSource(parameters, Code)
-        If results.Errors.Count > 0 Then
-            ' Every compile error gets its own message box.
+        If results.Errors.HasErrors Then
+            ' Every compile error gets its own message box; warnings are not shown.
             For Each [error] In results.Errors
-                MessageBox.Show([error].ToString())
+                If Not [error].IsWarning Then MessageBox.Show([error].ToString())
             Next
         Else
             ' The type must be named exactly TempClass with no namespace. If it is not found,
