@@ -55,7 +55,7 @@ Public Class CarrecInOut
                         Dim velocityX As Int16() = {0, 0, 0, 0}
                         Buffer.BlockCopy(data, i + p, velocityX, 0, 2)
                         rec.velocityX = velocityX(0)
-                        ' Raw 16383 / 16383.5 rounds to 0.999969, and raw -32768 gives -2.000031.
+                        ' Raw 16383 / 16383.5 rounds to 0.999969, and raw -32768 gives -2.000061.
                         ' The result is then scaled by the multiplier.
                         recr.velocityX = Math.Round(velocityX(0) / 16383.5, 6) * Hash.VELOCITY_MULTIPLIER
                         ' A non-finite product is stored as 0, so the scaled value stays usable.
@@ -217,9 +217,10 @@ Public Class CarrecInOut
             Buffer.BlockCopy(posZb, 0, data, 32 * i + 28, 4)
             i += 1
         End While
-        ' The file is written only if it already exists. It is never created here.
+        ' The file is written only if it already exists, and cut to the new samples. It is never
+        ' created here.
         If IO.File.Exists(IWE_Functions.SEARCH_PATH + "carrec" + Form1.XCARREC + ".rrr") Then
-            Using fsp = New IO.BinaryWriter(IO.File.Open(IWE_Functions.SEARCH_PATH + "carrec" + Form1.XCARREC + ".rrr", IO.FileMode.OpenOrCreate))
+            Using fsp = New IO.BinaryWriter(IO.File.Open(IWE_Functions.SEARCH_PATH + "carrec" + Form1.XCARREC + ".rrr", IO.FileMode.Truncate))
                 For Each value As Byte In data
                     fsp.Write(value)
                 Next

@@ -59,6 +59,10 @@ Public Class Form1Tests
         Assert.Equal(999, CarrecInOut.realrecord(1).Time)
         Assert.Equal(999, window.DataGridView1.Rows(1).Cells("Time").Value)
         Assert.Equal(10.0F, CarrecInOut.realrecord(1).PositionX)
+
+        CarrecInOut.record.RemoveAt(1)
+        window.SaveButton.PerformClick()
+        Assert.Equal(32L, New IO.FileInfo(file).Length)
     End Sub
 
     <Fact>
