@@ -1,7 +1,7 @@
 Public Class Quat
     ''' <summary>
     ''' Converts qorig into qloaded by negating the first three parts and keeping the fourth, so
-    ''' 1,2,3,4 becomes -1,-2,-3,4.
+    ''' 1,2,3,4 becomes -1,-2,-3,4. Text that is not four parts leaves qloaded as it is.
     ''' </summary>
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         Dim asplit2() As String
@@ -13,8 +13,8 @@ Public Class Quat
             asplit(1) = -Single.Parse(asplit(1).Trim())
             asplit(2) = -Single.Parse(asplit(2).Trim())
             asplit(3) = Single.Parse(asplit(3).Trim())
+            qloaded.Text = asplit(0) + "," + asplit(1) + "," + asplit(2) + "," + asplit(3)
         End If
-        qloaded.Text = asplit(0) + "," + asplit(1) + "," + asplit(2) + "," + asplit(3)
     End Sub
 
     ''' <summary>
@@ -27,7 +27,7 @@ Public Class Quat
             asplit(1) = -Single.Parse(asplit(1).Trim())
             asplit(2) = -Single.Parse(asplit(2).Trim())
             asplit(3) = Single.Parse(asplit(3).Trim())
+            qsaved.Text = asplit(0) + "," + asplit(1) + "," + asplit(2) + "," + asplit(3)
         End If
-        qsaved.Text = asplit(0) + "," + asplit(1) + "," + asplit(2) + "," + asplit(3)
     End Sub
 End Class
