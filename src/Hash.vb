@@ -30,8 +30,7 @@ Public Module Hash
                 ch = "/"
             End If
             ' The sums and shifts are kept to 32 bits, as the UInt32 hash wraps.
-            strc = CStr((last_hash_value + AscW(ch)) And UInt32.MaxValue)
-            Dim POW As Long = CLng(strc)
+            Dim POW As Long = (last_hash_value + AscW(ch)) And UInt32.MaxValue
             last_hash_value = (POW << 10) And UInt32.MaxValue
 
             POW = (POW + last_hash_value) And UInt32.MaxValue
