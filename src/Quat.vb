@@ -4,10 +4,7 @@ Public Class Quat
     ''' 1,2,3,4 becomes -1,-2,-3,4. Text that is not four parts leaves qloaded as it is.
     ''' </summary>
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
-        Dim asplit2() As String
         Dim asplit As String() = qorig.Text.Split(",")
-        asplit2 = qloaded.Text.Split(",")
-        asplit = qorig.Text.Split(",")
         If asplit.Length = 4 Then
             asplit(0) = -Single.Parse(asplit(0).Trim())
             asplit(1) = -Single.Parse(asplit(1).Trim())

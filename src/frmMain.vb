@@ -5,7 +5,7 @@ Public Class frmMain
     ''' </summary>
     Public Shared Sub Compile()
         Dim Code As String = My.Forms.IWEInterpretor.Code.Text
-        Dim csc As New Microsoft.VisualBasic.VBCodeProvider()
+        Dim provider As New Microsoft.VisualBasic.VBCodeProvider()
         Dim parameters As New System.CodeDom.Compiler.CompilerParameters
         parameters.ReferencedAssemblies.Add("mscorlib.dll")
         parameters.ReferencedAssemblies.Add("System.dll")
@@ -13,7 +13,7 @@ Public Class frmMain
         parameters.ReferencedAssemblies.Add("ScripthookDotNet.dll")
         parameters.GenerateExecutable = False
         parameters.GenerateInMemory = True
-        Dim results As System.CodeDom.Compiler.CompilerResults = csc.CompileAssemblyFromSource(parameters, Code)
+        Dim results As System.CodeDom.Compiler.CompilerResults = provider.CompileAssemblyFromSource(parameters, Code)
         If results.Errors.HasErrors Then
             ' Every compile error gets its own message box; warnings are not shown.
             For Each [error] In results.Errors
@@ -21,9 +21,8 @@ Public Class frmMain
             Next
         Else
             ' The type must be named exactly TempClass with no namespace. If it is not found,
-            ' Nothing is returned. Creating it runs its constructor.
-            Dim TempClassInstance As Object = results.CompiledAssembly.CreateInstance("TempClass")
-            Dim args As Object() = New Object(-1) {}
+            ' nothing is created. Creating it runs its constructor.
+            results.CompiledAssembly.CreateInstance("TempClass")
         End If
     End Sub
 
