@@ -23,8 +23,6 @@ Public Class CodeLine
     ''' Boolean, and anything else gives Object.
     ''' </summary>
     Public Sub findTypes()
-        Dim i As Single
-        i = 0
         Dim foundTypes As New Collection(Of String)
         For Each v In Values
             ' Trimming affects only the check; the stored Values stay untrimmed.

@@ -140,7 +140,6 @@ Module IWE_Functions
     ''' </summary>
     Function calculateEquation(str As String, func As CodeFunction) As CodeLine
         Dim line As CodeLine = New CodeLine
-        Dim values, dvalues, mvalues, pvalues As New Collection(Of Integer)
 
         Dim total As Decimal = 0
         Dim line2 As CodeLine
@@ -619,7 +618,6 @@ Module IWE_Functions
     ''' </summary>
     Function parseArray(lineItem As String) As String
         Dim pq As String()
-        Dim items As New Collection(Of String)
         pq = Split(lineItem, "[", -1)
         Dim bareVal As String = pq(1).Replace("]", "")
         Return bareVal

@@ -10,7 +10,7 @@ Public Class cIfStatement
     Public operations As New Collection(Of String)
 
     Public Function getIfStatement()
-        Dim k As Integer, ifS As String = "", x As Integer = 0, op As String = ""
+        Dim k As Integer, x As Integer = 0, op As String = ""
         For k = 0 To operators.Count - 1 Step 2
             ' For operators {a, 1, b, 2} and operations {=, >} this gives "a = 1 AND b > 2".
             op = op + operators.Item(k) + " " + operations.Item(x) + " " + operators.Item(k + 1)
@@ -22,7 +22,6 @@ Public Class cIfStatement
         Return op
     End Function
     Public Sub findTypes()
-        Dim indexer As Single = 0
         Dim t As New Collection(Of String)
         For Each oper As String In operators
             oper = Trim(oper)
