@@ -94,49 +94,49 @@ Public Class CarrecInOut
                         rec.XYZRightX = xyzrightX(0)
                         ' A signed byte / 127 maps to the range -1.008 to 1, for example 127 gives
                         ' 1 and -64 gives about -0.504.
-                        recr.XYZRightX = Single.Parse(xyzrightX(0) / 127)
+                        recr.XYZRightX = CSng(xyzrightX(0) / 127)
                     Case 11
                         Dim xyzrightY As SByte() = {0, 0, 0, 0}
                         Buffer.BlockCopy(data, i + p, xyzrightY, 0, 1)
                         rec.XYZRightY = xyzrightY(0)
-                        recr.XYZRightY = Single.Parse(xyzrightY(0) / 127)
+                        recr.XYZRightY = CSng(xyzrightY(0) / 127)
                     Case 12
                         Dim xyzrightZ As SByte() = {0, 0, 0, 0}
                         Buffer.BlockCopy(data, i + p, xyzrightZ, 0, 1)
                         rec.XYZRightZ = xyzrightZ(0)
-                        recr.XYZRightZ = Single.Parse(xyzrightZ(0) / 127)
+                        recr.XYZRightZ = CSng(xyzrightZ(0) / 127)
                     Case 13
                         Dim xyztopX As SByte() = {0, 0, 0, 0}
                         Buffer.BlockCopy(data, i + p, xyztopX, 0, 1)
                         rec.XYZTopX = xyztopX(0)
-                        recr.XYZTopX = Single.Parse(xyztopX(0) / 127)
+                        recr.XYZTopX = CSng(xyztopX(0) / 127)
                     Case 14
                         Dim xyztopY As SByte() = {0, 0, 0, 0}
                         Buffer.BlockCopy(data, i + p, xyztopY, 0, 1)
                         rec.XYZTopY = xyztopY(0)
-                        recr.XYZTopY = Single.Parse(xyztopY(0) / 127)
+                        recr.XYZTopY = CSng(xyztopY(0) / 127)
                     Case 15
                         Dim xyztopZ As SByte() = {0, 0, 0, 0}
                         Buffer.BlockCopy(data, i + p, xyztopZ, 0, 1)
                         rec.XYZTopZ = xyztopZ(0)
-                        recr.XYZTopZ = Single.Parse(xyztopZ(0) / 127)
+                        recr.XYZTopZ = CSng(xyztopZ(0) / 127)
                     Case 16
                         Dim steeringangle As SByte() = {0, 0, 0, 0}
                         Buffer.BlockCopy(data, i + p, steeringangle, 0, 1)
                         rec.SteeringAngle = steeringangle(0)
                         ' Steering is in twentieths, for example raw 40 gives 2.
-                        recr.SteeringAngle = Single.Parse(steeringangle(0) / 20)
+                        recr.SteeringAngle = CSng(steeringangle(0) / 20)
                     Case 17
                         Dim gaspedalpower As SByte() = {0, 0, 0, 0}
                         Buffer.BlockCopy(data, i + p, gaspedalpower, 0, 1)
                         rec.GasPedalPower = gaspedalpower(0)
                         ' Pedal values are in hundredths, for example raw 100 gives 1.
-                        recr.GasPedalPower = Single.Parse(gaspedalpower(0) / 100)
+                        recr.GasPedalPower = CSng(gaspedalpower(0) / 100)
                     Case 18
                         Dim breakpedalpower As SByte() = {0, 0, 0, 0}
                         Buffer.BlockCopy(data, i + p, breakpedalpower, 0, 1)
                         rec.BreakPedalPower = breakpedalpower(0)
-                        recr.BreakPedalPower = Single.Parse(breakpedalpower(0) / 100)
+                        recr.BreakPedalPower = CSng(breakpedalpower(0) / 100)
                     Case 19
                         ' The handbrake byte is copied unscaled into both forms.
                         rec.Handbrake = data(i + p)

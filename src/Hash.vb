@@ -7,7 +7,7 @@ Public Module Hash
 
         Dim last_hash_value As UInt32 = 0
 
-        Dim strc As String = ""
+        Dim final_hash_value As Long = 0
         Dim i As Integer = 0
         Dim IsNullReached As Boolean = False
 
@@ -40,16 +40,16 @@ Public Module Hash
             last_hash_value = last_hash_value Xor POW
             i = i + 1
         End While
-        strc = last_hash_value << 3
+        final_hash_value = last_hash_value << 3
 
-        strc = (last_hash_value + CLng(strc)) And UInt32.MaxValue
+        final_hash_value = (last_hash_value + final_hash_value) And UInt32.MaxValue
 
-        Dim POW2 As Long = CLng(strc) >> 11
+        Dim POW2 As Long = final_hash_value >> 11
 
-        strc = (POW2 Xor CLng(strc))
+        final_hash_value = (POW2 Xor final_hash_value)
 
-        POW2 = (CLng(strc) << 15) And UInt32.MaxValue
-        last_hash_value = (POW2 + CLng(strc)) And UInt32.MaxValue
+        POW2 = (final_hash_value << 15) And UInt32.MaxValue
+        last_hash_value = (POW2 + final_hash_value) And UInt32.MaxValue
         ' Turns 0 into 2 and 1 into 3, so the result is never below 2.
         If last_hash_value < 2 Then
             last_hash_value = last_hash_value + 2

@@ -147,12 +147,12 @@ Module IWE_Functions
 
             ' Other operators become spaces so the Substring below keeps only the leading run of
             ' this operator, e.g. "2*3+4" gives "2*3".
-            Dim val As String = CStr(str.Replace("+", " ").Replace("-", " ").Replace("/", " "))
+            Dim val As String = str.Replace("+", " ").Replace("-", " ").Replace("/", " ")
             If val.Contains(" ") Then
                 val = val.Substring(0, val.IndexOf(" "))
             End If
 
-            Dim numa As Decimal = CDec(parseEquation(val, func, "*").Value)
+            Dim numa As Decimal = parseEquation(val, func, "*").Value
             ' Replace removes every occurrence of val, not only the first.
             str = str.Replace(val, "")
             total += numa
@@ -163,11 +163,11 @@ Module IWE_Functions
         If str.Contains("/") Then 'division
 
 
-            Dim val As String = CStr(str.Replace("+", " ").Replace("-", " ").Replace("*", " "))
+            Dim val As String = str.Replace("+", " ").Replace("-", " ").Replace("*", " ")
             If val.Contains(" ") Then
                 val = val.Substring(0, val.IndexOf(" "))
             End If
-            Dim numa As Decimal = CDec(parseEquation(val, func, "/").Value)
+            Dim numa As Decimal = parseEquation(val, func, "/").Value
             total += numa
             str = str.Replace(val, "")
             line.Values.Add(CStr(numa))
@@ -176,11 +176,11 @@ Module IWE_Functions
         End If
         If str.Contains("-") Then 'minus
 
-            Dim val As String = CStr(str.Replace("+", " ").Replace("*", " ").Replace("/", " "))
+            Dim val As String = str.Replace("+", " ").Replace("*", " ").Replace("/", " ")
             If val.Contains(" ") Then
                 val = val.Substring(0, val.IndexOf(" "))
             End If
-            Dim numa As Decimal = CDec(parseEquation(val, func, "-").Value)
+            Dim numa As Decimal = parseEquation(val, func, "-").Value
             total += numa
             str = str.Replace(val, "")
             line.Values.Add(CStr(numa))
@@ -188,12 +188,12 @@ Module IWE_Functions
             line.findTypes()
         End If
         If str.Contains("+") Then 'addition
-            Dim val As String = CStr(str.Replace("*", " ").Replace("-", " ").Replace("/", " "))
+            Dim val As String = str.Replace("*", " ").Replace("-", " ").Replace("/", " ")
             If val.Contains(" ") Then
                 val = val.Substring(0, val.IndexOf(" "))
             End If
-            Dim numa As Decimal = CDec(parseEquation(val, func, "+").Value)
-            total = CDec(total + numa)
+            Dim numa As Decimal = parseEquation(val, func, "+").Value
+            total += numa
             str = str.Replace(val, "")
             line.Values.Add(CStr(numa))
             line.Name = "EQ"
