@@ -220,9 +220,9 @@ Public Class CarrecInOut
         ' The file is written only if it already exists, and cut to the new samples. It is never
         ' created here.
         If IO.File.Exists(IWE_Functions.SEARCH_PATH + "carrec" + Form1.XCARREC + ".rrr") Then
-            Using fsp = New IO.BinaryWriter(IO.File.Open(IWE_Functions.SEARCH_PATH + "carrec" + Form1.XCARREC + ".rrr", IO.FileMode.Truncate))
+            Using writer = New IO.BinaryWriter(IO.File.Open(IWE_Functions.SEARCH_PATH + "carrec" + Form1.XCARREC + ".rrr", IO.FileMode.Truncate))
                 For Each value As Byte In data
-                    fsp.Write(value)
+                    writer.Write(value)
                 Next
             End Using
         End If

@@ -13,18 +13,18 @@ Public Class CodeExecution
             End If
             ' The match ignores case. The stored name is trimmed but the argument is not.
             If p.Name.Trim.ToUpper = name.ToUpper Then
-                Dim CharArray As String() = New String() {}
+                Dim parts As String() = New String() {}
                 Dim x As Integer = 0
                 If data.Contains(",") Then
-                    CharArray = data.Split(","c)
+                    parts = data.Split(","c)
                 Else
-                    CharArray = {data}
+                    parts = {data}
                 End If
                 ' Parts past the existing Values count are dropped. Parts are not trimmed, so "1,
                 ' 2" stores " 2".
-                For Each j As String In CharArray
+                For Each j As String In parts
                     If IWE_Functions.VARS(i).Values.Count > x Then
-                        IWE_Functions.VARS(i).Values(x) = CharArray(x)
+                        IWE_Functions.VARS(i).Values(x) = parts(x)
                         IWE_Functions.VARS(i).findTypes()
                         Console.WriteLine("setting var: " & name & "= " & IWE_Functions.VARS(i).Values(0))
                     End If

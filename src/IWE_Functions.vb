@@ -142,7 +142,7 @@ Module IWE_Functions
         Dim line As CodeLine = New CodeLine
 
         Dim total As Decimal = 0
-        Dim line2 As CodeLine
+        Dim result As CodeLine
         If str.Contains("*") Then 'multiplication
 
             ' Other operators become spaces so the Substring below keeps only the leading run of
@@ -200,10 +200,10 @@ Module IWE_Functions
             line.findTypes()
         End If
 
-        line2 = New CodeLine()
-        line2.Values.Add(CStr(total))
-        line2.findTypes()
-        Return line2
+        result = New CodeLine()
+        result.Values.Add(CStr(total))
+        result.findTypes()
+        Return result
     End Function
 
     ''' <summary>
@@ -259,12 +259,12 @@ Module IWE_Functions
     End Function
 
     ''' <summary>
-    ''' Calls the public method named by codeLine on a new CodeExecution, passing args as its
+    ''' Calls the public method named by methodName on a new CodeExecution, passing args as its
     ''' parameters. An unknown name raises MissingMemberException.
     ''' </summary>
-    Sub EXECUTECODE(codeLine As String, args As String())
+    Sub EXECUTECODE(methodName As String, args As String())
         Dim thisExecution As New CodeExecution
-        CallByName(thisExecution, codeLine, CallType.Method, args)
+        CallByName(thisExecution, methodName, CallType.Method, args)
 
     End Sub
 
@@ -276,8 +276,8 @@ Module IWE_Functions
     Sub parser(inputText As String())
         Dim isSetFunct As Boolean = False
 
-        Dim val As New Collection(Of CodeLine)
-        Dim i As New Collection(Of CodeLine)
+        Dim calls As New Collection(Of CodeLine)
+        Dim varValues As New Collection(Of CodeLine)
         Dim funcVars As New Collection(Of CodeLine)
         Dim functionName As String = ""
         Dim isFunctionCode As Boolean = False
@@ -378,7 +378,7 @@ Module IWE_Functions
                                 cl.Values.Add(splited(1))
                                 cl.findTypes()
                                 cl.Type = CodeLine.types.cVariable
-                                i.Add(cl)
+                                varValues.Add(cl)
                             End If
                         End If
                     ElseIf port.Contains("{") Then
@@ -424,24 +424,24 @@ Module IWE_Functions
                                 ' Copies the gathered items into the new CodeFunction before the
                                 ' shared collections are cleared for the next function.
                                 Dim thisFunction As New CodeFunction
-                                For Each xx As cIfStatement In ifs
-                                    thisFunction.Ifs.Add(xx)
+                                For Each item As cIfStatement In ifs
+                                    thisFunction.Ifs.Add(item)
                                 Next
-                                For Each xx As CodeLine In funcVars
-                                    thisFunction.Vars.Add(xx)
+                                For Each item As CodeLine In funcVars
+                                    thisFunction.Vars.Add(item)
                                 Next
-                                For Each xx As CodeLine In val
-                                    thisFunction.Calls.Add(xx)
+                                For Each item As CodeLine In calls
+                                    thisFunction.Calls.Add(item)
                                 Next
-                                For Each xx As CodeLine In i
-                                    thisFunction.VarValues.Add(xx)
+                                For Each item As CodeLine In varValues
+                                    thisFunction.VarValues.Add(item)
                                 Next
                                 thisFunction.Name = functionName
                                 FUNCTIONS.Add(thisFunction)
-                                i.Clear()
+                                varValues.Clear()
                                 funcVars.Clear()
                                 ifs.Clear()
-                                val.Clear()
+                                calls.Clear()
                             End If
 
                         End If
@@ -484,9 +484,9 @@ Module IWE_Functions
                         End If
 
                         'if statement
-                        Dim ss As cIfStatement = parseIfOperations(forIf, ifId)
+                        Dim statement As cIfStatement = parseIfOperations(forIf, ifId)
 
-                        ifs.Add(ss)
+                        ifs.Add(statement)
 
 
                     ElseIf port.Contains("(") Or port.Contains(")") Then
@@ -508,31 +508,31 @@ Module IWE_Functions
                             ElseIf port.Contains(",") Then
                                 'its a part of a function call
                                 MsgBox("func")
-                                Dim dddd As New CodeLine()
+                                Dim callLine As New CodeLine()
                                 Console.WriteLine("notFunction and contains comma")
-                                Dim ff As String() = Split(port.Replace("(", ",").Replace(")", ""), ",")
-                                If ff.Length > 0 Then
+                                Dim parts As String() = Split(port.Replace("(", ",").Replace(")", ""), ",")
+                                If parts.Length > 0 Then
                                     Dim cnt As Integer = 0
-                                    For Each item As String In ff
+                                    For Each item As String In parts
                                         If cnt = 0 Then
-                                            dddd.Name = item
+                                            callLine.Name = item
                                         Else
-                                            dddd.Values.Add(item)
+                                            callLine.Values.Add(item)
                                         End If
                                         cnt += 1
                                     Next
-                                    dddd.findTypes()
-                                    val.Add(dddd)
+                                    callLine.findTypes()
+                                    calls.Add(callLine)
                                 End If
 
                             Else
                                 ' Single-argument call inside a function: the name before "(" and
                                 ' the text after it, without ")", form one Calls entry.
-                                Dim xy As String() = port.Split("(")
-                                Dim dddd As New CodeLine()
-                                dddd.Name = Trim(xy(0))
-                                dddd.Values.Add(xy(1).Replace(")", ""))
-                                val.Add(dddd)
+                                Dim parts As String() = port.Split("(")
+                                Dim callLine As New CodeLine()
+                                callLine.Name = Trim(parts(0))
+                                callLine.Values.Add(parts(1).Replace(")", ""))
+                                calls.Add(callLine)
 
                             End If
                         Else
@@ -541,24 +541,24 @@ Module IWE_Functions
                             ' Calls inside an IF go to the current IF's ifFunction. A "(" must be
                             ' present, since IndexOf would return -1 and Substring would throw.
                             Dim values As String = port.Substring(port.IndexOf("("), port.Length - port.IndexOf("("))
-                            Dim dddd As New CodeLine()
-                            dddd.Name = Trim(name)
+                            Dim callLine As New CodeLine()
+                            callLine.Name = Trim(name)
                             If values.Contains(",") Then
-                                For Each pq As String In values.Split(",")
-                                    pq = pq.Replace("(", "")
-                                    pq = pq.Replace(")", "")
-                                    pq = pq.Replace(";", "")
-                                    dddd.Values.Add(pq)
+                                For Each part As String In values.Split(",")
+                                    part = part.Replace("(", "")
+                                    part = part.Replace(")", "")
+                                    part = part.Replace(";", "")
+                                    callLine.Values.Add(part)
                                 Next
-                                dddd.findTypes()
+                                callLine.findTypes()
                             Else
                                 values = values.Replace("(", "")
                                 values = values.Replace(")", "")
-                                dddd.Values.Add(values)
-                                dddd.findTypes()
+                                callLine.Values.Add(values)
+                                callLine.findTypes()
                             End If
 
-                            ifs(ifs.Count - 1).ifFunction.Add(dddd)
+                            ifs(ifs.Count - 1).ifFunction.Add(callLine)
 
                         End If
 
@@ -569,11 +569,11 @@ Module IWE_Functions
                         If Not isIfStatement Or (isIfCode And isIfStatement) Then
                             If isIfCode And isIfStatement Then
                                 'check name against function name
-                                Dim dddd As New CodeLine
-                                dddd.Name = current_var
-                                dddd.Values.Add(port)
-                                dddd.findTypes()
-                                ifs(ifs.Count - 1).ifFunction.Add(dddd)
+                                Dim callLine As New CodeLine
+                                callLine.Name = current_var
+                                callLine.Values.Add(port)
+                                callLine.findTypes()
+                                ifs(ifs.Count - 1).ifFunction.Add(callLine)
                             Else
                                 If isSetFunct Then
                                     Console.WriteLine("isFunction")
@@ -614,12 +614,12 @@ Module IWE_Functions
 
     ''' <summary>
     ''' Returns the text between the first "[" and the next "[" or the end, with every "]" removed;
-    ''' "[1,2]" gives "1,2". A line without "[" throws on pq(1).
+    ''' "[1,2]" gives "1,2". A line without "[" throws on parts(1).
     ''' </summary>
     Function parseArray(lineItem As String) As String
-        Dim pq As String()
-        pq = Split(lineItem, "[", -1)
-        Dim bareVal As String = pq(1).Replace("]", "")
+        Dim parts As String()
+        parts = Split(lineItem, "[", -1)
+        Dim bareVal As String = parts(1).Replace("]", "")
         Return bareVal
     End Function
 
@@ -628,31 +628,31 @@ Module IWE_Functions
     ''' one value, and findTypes sets the types.
     ''' </summary>
     Function parseObject(lineItem As String) As CodeLine
-        Dim string_value As New CodeLine
+        Dim result As New CodeLine
         If lineItem.Contains("{") And lineItem.Contains("}") Then
-            Dim cv As String() = Split(lineItem, "{", -1)
-            Dim var_vals As String = cv(1).Replace("}", "")
+            Dim parts As String() = Split(lineItem, "{", -1)
+            Dim var_vals As String = parts(1).Replace("}", "")
             If var_vals.Contains(",") Then
-                For Each ssx As String In var_vals.Split(",")
-                    string_value.Values.Add(ssx.Trim)
+                For Each part As String In var_vals.Split(",")
+                    result.Values.Add(part.Trim)
                 Next
-                string_value.findTypes()
+                result.findTypes()
             Else
-                string_value.Values.Add(var_vals.Trim)
-                string_value.findTypes()
+                result.Values.Add(var_vals.Trim)
+                result.findTypes()
             End If
         ElseIf lineItem.Contains(",") Then
             'no {}
-            For Each ssx As String In lineItem.Split(",")
-                string_value.Values.Add(ssx.Trim)
+            For Each part As String In lineItem.Split(",")
+                result.Values.Add(part.Trim)
             Next
-            string_value.findTypes()
+            result.findTypes()
         Else
             'its a pur type really, set it as one via codeline
-            string_value.Values.Add(lineItem)
-            string_value.findTypes()
+            result.Values.Add(lineItem)
+            result.findTypes()
         End If
-        Return string_value
+        Return result
     End Function
 
     ''' <summary>
@@ -772,14 +772,14 @@ Module IWE_Functions
     End Function
 
     ''' <summary>
-    ''' Runs every function whose name matches iw, not only the first. A function that lists itself
-    ''' among its calls re-enters here with no depth limit.
+    ''' Runs every function whose name matches callLine, not only the first. A function that lists
+    ''' itself among its calls re-enters here with no depth limit.
     ''' </summary>
-    Sub findFunction(iw As CodeLine)
+    Sub findFunction(callLine As CodeLine)
         Dim foundFunction As Boolean = False
         Dim count As Integer = 0
         For Each func As CodeFunction In FUNCTIONS
-            If iw.Name = func.Name Then
+            If callLine.Name = func.Name Then
                 evalCode(func)
                 foundFunction = True
                 ' count is the index in FUNCTIONS, so the root's second child must list the
@@ -794,34 +794,34 @@ Module IWE_Functions
         ' Unknown names are only logged; name "F" with values "1","2" prints "Calling external
         ' func F(1,2)".
         If Not foundFunction Then
-            Dim sss As String = iw.Name & "("
-            Dim ss As Integer = 0
-            For Each i As String In iw.Values
-                sss &= i
-                If ss < iw.Values.Count - 1 Then
-                    sss &= ","
+            Dim signature As String = callLine.Name & "("
+            Dim k As Integer = 0
+            For Each value As String In callLine.Values
+                signature &= value
+                If k < callLine.Values.Count - 1 Then
+                    signature &= ","
                 End If
-                ss += 1
+                k += 1
             Next
-            sss &= ")"
-            Console.WriteLine("Calling external func " & sss)
+            signature &= ")"
+            Console.WriteLine("Calling external func " & signature)
         End If
     End Sub
 
     ''' <summary>
     ''' Runs a function: assigns its VarValues in order, then runs its Calls, then its IF chains.
     ''' </summary>
-    Sub evalCode(iw As CodeFunction)
+    Sub evalCode(func As CodeFunction)
         Dim i As Integer = 0
-        For Each cindex As CodeLine In iw.VarValues
+        For Each assignment As CodeLine In func.VarValues
 
-            Dim value As String = cindex.Values(0)
+            Dim value As String = assignment.Values(0)
             ' Any of + - * / sends the value through calculateEquation, so a negative literal such
             ' as "-5" is evaluated too.
             If value.Contains("+") Or value.Contains("-") Or value.Contains("*") Or value.Contains("/") Then
-                value = calculateEquation(cindex.Values(0).Trim, iw).Values(0)
+                value = calculateEquation(assignment.Values(0).Trim, func).Values(0)
             End If
-            EXECUTECODE("setVar", New String() {cindex.Name.Trim, value})
+            EXECUTECODE("setVar", New String() {assignment.Name.Trim, value})
             ' i must match the order of VarValues under the root's first child. A called function
             ' may have more assignments than that list shows.
             If My.Forms.IWEInterpretor.TreeView1.Nodes(0).Nodes.Count > 1 AndAlso My.Forms.IWEInterpretor.TreeView1.Nodes(0).Nodes(0).Nodes.Count > i Then
@@ -831,12 +831,12 @@ Module IWE_Functions
 
         Next
         i = 0
-        For Each cindex As CodeLine In iw.Calls
+        For Each callLine As CodeLine In func.Calls
 
-            findFunction(cindex)
+            findFunction(callLine)
             ' Each call entry needs at least one value. After the callee runs, its name is
             ' assigned the first argument.
-            EXECUTECODE("setVar", New String() {cindex.Name.Trim, cindex.Values(0)})
+            EXECUTECODE("setVar", New String() {callLine.Name.Trim, callLine.Values(0)})
 
             i += 1
 
@@ -844,11 +844,11 @@ Module IWE_Functions
         ' id 0 always evaluates and starts a chain. ELSEIF and ELSE evaluate only while every
         ' earlier branch returned false: with IF false and ELSEIF true, ELSE is skipped.
         Dim preif As Boolean = False 'if use previous val for next statement
-        For Each sif As cIfStatement In iw.Ifs
+        For Each sif As cIfStatement In func.Ifs
             If sif.id = 0 Then
-                preif = sif.evaluate(iw)
+                preif = sif.evaluate(func)
             ElseIf preif = False Then
-                preif = sif.evaluate(iw)
+                preif = sif.evaluate(func)
             End If
         Next
     End Sub
@@ -858,16 +858,16 @@ Module IWE_Functions
     ''' marks no tree nodes.
     ''' </summary>
     Sub evalAllCode()
-        For Each port As CodeFunction In FUNCTIONS
-            For Each cindex As CodeLine In port.VarValues
-                EXECUTECODE("setVar", New String() {cindex.Name, cindex.Values(0)})
+        For Each func As CodeFunction In FUNCTIONS
+            For Each assignment As CodeLine In func.VarValues
+                EXECUTECODE("setVar", New String() {assignment.Name, assignment.Values(0)})
             Next
             Dim preif As Boolean = False
-            For Each sif As cIfStatement In port.Ifs
+            For Each sif As cIfStatement In func.Ifs
                 If sif.id = 0 Then
-                    preif = sif.evaluate(port)
+                    preif = sif.evaluate(func)
                 ElseIf preif = False Then
-                    preif = sif.evaluate(port)
+                    preif = sif.evaluate(func)
                 End If
             Next
         Next
