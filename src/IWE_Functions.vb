@@ -703,7 +703,7 @@ Module IWE_Functions
 
     ''' <summary>
     ''' Splits a condition on " AND " (uppercase, spaces required). Each part adds one entry to
-    ''' operations and two to operators, so part k uses operators 2k and 2k+1. A part with no
+    ''' operations and two to operands, so part k uses operands 2k and 2k+1. A part with no
     ''' operator adds "" and an empty right side.
     ''' </summary>
     Function parseIfOperations(ifstr As String, type As Integer) As cIfStatement
@@ -723,47 +723,47 @@ Module IWE_Functions
                 'equals
                 Dim s As String() = Split(p, "==", -1)
                 ifstatement.operations.Add("==")
-                ifstatement.operators.Add(s(0).Trim)
-                ifstatement.operators.Add(s(1).Trim)
+                ifstatement.operands.Add(s(0).Trim)
+                ifstatement.operands.Add(s(1).Trim)
                 i += 1
             ElseIf p.Contains("!=") Then
                 'not equals
                 Dim s As String() = Split(p, "!=", -1)
                 ifstatement.operations.Add("!=")
-                ifstatement.operators.Add(s(0).Trim)
-                ifstatement.operators.Add(s(1).Trim)
+                ifstatement.operands.Add(s(0).Trim)
+                ifstatement.operands.Add(s(1).Trim)
                 i += 1
             ElseIf p.Contains(">=") Then
                 'greater than equal
                 Dim s As String() = Split(p, ">=", -1)
                 ifstatement.operations.Add(">=")
-                ifstatement.operators.Add(s(0).Trim)
-                ifstatement.operators.Add(s(1).Trim)
+                ifstatement.operands.Add(s(0).Trim)
+                ifstatement.operands.Add(s(1).Trim)
                 i += 1
             ElseIf p.Contains("<=") Then
                 'less than equal
                 Dim s As String() = Split(p, "<=", -1)
                 ifstatement.operations.Add("<=")
-                ifstatement.operators.Add(s(0).Trim)
-                ifstatement.operators.Add(s(1).Trim)
+                ifstatement.operands.Add(s(0).Trim)
+                ifstatement.operands.Add(s(1).Trim)
                 i += 1
             ElseIf p.Contains("<") Then
                 'less than
                 Dim s As String() = Split(p, "<", -1)
                 ifstatement.operations.Add("<")
-                ifstatement.operators.Add(s(0).Trim)
-                ifstatement.operators.Add(s(1).Trim)
+                ifstatement.operands.Add(s(0).Trim)
+                ifstatement.operands.Add(s(1).Trim)
                 i += 1
             ElseIf p.Contains(">") Then
                 Dim s As String() = Split(p, ">", -1)
                 ifstatement.operations.Add(">")
-                ifstatement.operators.Add(s(0).Trim)
-                ifstatement.operators.Add(s(1).Trim)
+                ifstatement.operands.Add(s(0).Trim)
+                ifstatement.operands.Add(s(1).Trim)
                 i += 1
             Else
                 ifstatement.operations.Add("")
-                ifstatement.operators.Add(p)
-                ifstatement.operators.Add("")
+                ifstatement.operands.Add(p)
+                ifstatement.operands.Add("")
                 i += 1
             End If
         End While

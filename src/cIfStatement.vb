@@ -5,16 +5,16 @@ Public Class cIfStatement
     Public ifVars As New Collection(Of CodeLine)
     Public ifVarVals As New Collection(Of CodeLine)
     Public ifFunction As New Collection(Of CodeLine)
-    Public operators As New Collection(Of String)
-    Public operatorsTypes As New Collection(Of String)
+    Public operands As New Collection(Of String)
+    Public operandTypes As New Collection(Of String)
     Public operations As New Collection(Of String)
 
     Public Function getIfStatement()
         Dim k As Integer, x As Integer = 0, op As String = ""
-        For k = 0 To operators.Count - 1 Step 2
-            ' For operators {a, 1, b, 2} and operations {=, >} this gives "a = 1 AND b > 2".
-            op = op + operators.Item(k) + " " + operations.Item(x) + " " + operators.Item(k + 1)
-            If k + 2 < operators.Count Then
+        For k = 0 To operands.Count - 1 Step 2
+            ' For operands {a, 1, b, 2} and operations {=, >} this gives "a = 1 AND b > 2".
+            op = op + operands.Item(k) + " " + operations.Item(x) + " " + operands.Item(k + 1)
+            If k + 2 < operands.Count Then
                 op += " AND "
             End If
             x += 1
@@ -23,27 +23,27 @@ Public Class cIfStatement
     End Function
     Public Sub findTypes()
         Dim t As New Collection(Of String)
-        For Each oper As String In operators
-            oper = Trim(oper)
+        For Each operand As String In operands
+            operand = Trim(operand)
             ' Numbers are checked before quotes: 1.5 gives Single, 15 gives Int32.
-            If IsNumeric(oper) Then ' it's an integer or single
-                If oper.Contains(".") Then
+            If IsNumeric(operand) Then ' it's an integer or single
+                If operand.Contains(".") Then
                     t.Add("Single")
                 Else
                     t.Add("Int32")
                 End If
-            ElseIf oper.Contains("""") Then
+            ElseIf operand.Contains("""") Then
                 t.Add("String")
             Else
                 Dim bool As Boolean = False
-                If Boolean.TryParse(oper, bool) Then
+                If Boolean.TryParse(operand, bool) Then
                     t.Add("Boolean")
                 Else
                     t.Add("Object")
                 End If
             End If
         Next
-        operatorsTypes = t
+        operandTypes = t
     End Sub
     Public Function evaluate(func As CodeFunction) As Boolean
         Dim eval As Boolean = False
@@ -52,19 +52,19 @@ Public Class cIfStatement
         findTypes()
 
 
-        If operators.Count >= 2 Then
-            ' Operands come in pairs, so operators needs an even count; operations holds one
+        If operands.Count >= 2 Then
+            ' Operands come in pairs, so operands needs an even count; operations holds one
             ' comparison per pair, indexed by i.
-            While ind < operators.Count
-                'need to evaluate operators
+            While ind < operands.Count
+                'need to evaluate operands
                 'check the vars 
-                Dim var1 As CodeLine = getVar(operators.Item(ind), func)
-                Dim var2 As CodeLine = getVar(operators.Item(ind + 1), func)
+                Dim var1 As CodeLine = getVar(operands.Item(ind), func)
+                Dim var2 As CodeLine = getVar(operands.Item(ind + 1), func)
                 ' An ELSE (id 2) has no condition: once evalCode reaches it, its body runs. The pairs
                 ' are joined by AND, so a pair that fails ends the test, and the body runs once, after
                 ' the last pair held.
                 If CompareTo(var1, var2, operations.Item(i)) = False And id <> 2 Then Exit While
-                If ind + 2 >= operators.Count Then
+                If ind + 2 >= operands.Count Then
                     Console.WriteLine("EXECUTING")
                     For Each statement In Me.ifFunction
                         findFunction(statement)

@@ -78,11 +78,11 @@ Public Class InterpreterTests
         Dim condition As cIfStatement = IWE_Functions.parseIfOperations("A<=1 AND B>=2 AND C!=D", 1)
         Assert.Equal(1, condition.id)
         Assert.Equal({"<=", ">=", "!="}, condition.operations)
-        Assert.Equal({"A", "1", "B", "2", "C", "D"}, condition.operators)
+        Assert.Equal({"A", "1", "B", "2", "C", "D"}, condition.operands)
         Assert.Equal("A <= 1 AND B >= 2 AND C != D", condition.getIfStatement())
         Dim bare As cIfStatement = IWE_Functions.parseIfOperations("A", 0)
         Assert.Equal({""}, bare.operations)
-        Assert.Equal({"A", ""}, bare.operators)
+        Assert.Equal({"A", ""}, bare.operands)
     End Sub
 
     <Fact>
